@@ -92,6 +92,22 @@ Public Class LightMenuStrip
     End Property
 #End Region
     ''' <summary>
+    ''' Mono's ToolStrip.BackColor only stores the colour and raises no BackColorChanged, so the
+    ''' strip repaints here as well.
+    ''' </summary>
+    Public Shadows Property BackColor() As Color
+        Get
+            Return MyBase.BackColor
+        End Get
+        Set(ByVal Value As Color)
+            If Not Value.Equals(MyBase.BackColor) Then
+                MyBase.BackColor = Value
+                Me.Refresh()
+            End If
+        End Set
+    End Property
+
+    ''' <summary>
     ''' BackColor is the solid fill and the first gradient stop, so either mode needs a repaint.
     ''' </summary>
     Private Sub LightMenuStrip_BackColorChanged(sender As Object, e As System.EventArgs) Handles Me.BackColorChanged
