@@ -14,6 +14,7 @@ Public Class LightMenuStripTests
 
     <Fact>
     Public Sub RepaintsWhenWhatItPaintsChanges()
+        ' Each property that the paint reads, BackColor in both the gradient and the solid fill.
         Using host As New Form, strip As New LightMenuStrip.LightMenuStrip
             host.Controls.Add(strip)
             host.Show()
