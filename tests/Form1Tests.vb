@@ -27,18 +27,11 @@ Public Class Form1Tests
     <Fact>
     Public Sub ProgramOpensForm1()
         Dim opened As String = Nothing
-        Using timer As New Timer With {.Interval = 100}
-            AddHandler timer.Tick,
-                Sub()
-                    For Each window In Application.OpenForms.OfType(Of LightMenuStrip_Test.Form1)().Where(Function(f) f IsNot Form).ToList()
-                        timer.Stop()
-                        opened = window.Text
-                        window.Close()
-                    Next
-                End Sub
-            timer.Start()
-            GetType(LightMenuStrip_Test.Form1).Assembly.EntryPoint.Invoke(Nothing, {New String() {}})
-        End Using
+        WhileOpen(Sub() GetType(LightMenuStrip_Test.Form1).Assembly.EntryPoint.Invoke(Nothing, {New String() {}}),
+                  Sub(window)
+                      opened = window.Text
+                      window.Close()
+                  End Sub)
         Assert.Equal("LightMenuStrip 1.0 Test", opened)
     End Sub
 
@@ -109,28 +102,39 @@ Public Class Form1Tests
     End Sub
 
     ''' <summary>
-    ''' Clicks the button; once its modal colour dialog is open, a timer types 100 in the dialog's
-    ''' Red field and presses the dialog's button named answer. Returns the Red field as it opened.
+    ''' Clicks the button; once its modal colour dialog is open, types 100 in the dialog's Red
+    ''' field and presses the dialog's button named answer. Returns the Red field as it opened.
     ''' </summary>
     Private Function TypeRedAndAnswer(ByVal button As Button, ByVal answer As String) As String
         Dim opened As String = Nothing
+        WhileOpen(AddressOf button.PerformClick,
+                  Sub(dialog)
+                      Dim label = dialog.Controls.OfType(Of Label)().First(Function(l) l.Text = "Red:")
+                      Dim field = dialog.Controls.OfType(Of TextBox)().First(Function(b) b.Left > label.Left AndAlso b.Top <= label.Top AndAlso b.Bottom > label.Top)
+                      opened = field.Text
+                      ' The dialog reads the field only after a key press in it, as when typed.
+                      GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(field, {New KeyPressEventArgs("1"c)})
+                      field.Text = "100"
+                      dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = answer).PerformClick()
+                  End Sub)
+        Return opened
+    End Function
+
+    ''' <summary>
+    ''' Runs open, which blocks in a modal loop, and from a timer hands the first window other than
+    ''' this test's form that it opens to use, once.
+    ''' </summary>
+    Private Sub WhileOpen(ByVal open As Action, ByVal use As Action(Of Form))
         Using timer As New Timer With {.Interval = 100}
             AddHandler timer.Tick,
                 Sub()
-                    For Each dialog In Application.OpenForms.OfType(Of Form)().Where(Function(f) f IsNot Form).ToList()
+                    For Each window In Application.OpenForms.OfType(Of Form)().Where(Function(f) f IsNot Form).ToList()
                         timer.Stop()
-                        Dim label = dialog.Controls.OfType(Of Label)().First(Function(l) l.Text = "Red:")
-                        Dim field = dialog.Controls.OfType(Of TextBox)().First(Function(b) b.Left > label.Left AndAlso b.Top <= label.Top AndAlso b.Bottom > label.Top)
-                        opened = field.Text
-                        ' The dialog reads the field only after a key press in it, as when typed.
-                        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(field, {New KeyPressEventArgs("1"c)})
-                        field.Text = "100"
-                        dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = answer).PerformClick()
+                        use(window)
                     Next
                 End Sub
             timer.Start()
-            button.PerformClick()
+            open()
         End Using
-        Return opened
-    End Function
+    End Sub
 End Class
