@@ -131,21 +131,14 @@ Public Class LightMenuStrip
         MyBase.OnPaintBackground(e)
         Dim linGrBrush As Drawing2D.LinearGradientBrush
         Dim solidBrush As SolidBrush
-        Dim c1 As Color = Me.BackColor
-        Dim c2 As Color
         Dim rect As Rectangle = New System.Drawing.Rectangle(0, 0, Me.Width, Me.Height)
-
-        If (Me._GradientUse) Then
-            c2 = Me._BackColor2
-        End If
-
 
         ' The same flag decides here and at the fill below, so the brush that is filled is always
         ' the one that was created and disposed.
         If Me._GradientUse Then
-            linGrBrush = New Drawing2D.LinearGradientBrush(rect, c1, c2, Me._GradientDirection)
+            linGrBrush = New Drawing2D.LinearGradientBrush(rect, Me.BackColor, Me._BackColor2, Me._GradientDirection)
         Else
-            solidBrush = New SolidBrush(c1)
+            solidBrush = New SolidBrush(Me.BackColor)
         End If
 
         With e.Graphics
@@ -158,6 +151,5 @@ Public Class LightMenuStrip
             End If
 
         End With
-        rect = Nothing
     End Sub
 End Class
