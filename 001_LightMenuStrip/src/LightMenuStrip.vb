@@ -6,7 +6,7 @@ Imports System.Windows.Forms.Design
 <AttributeUsage(AttributeTargets.All)> _
 Public Class LightMenuStrip
 
-#Region "Private methods"
+#Region "Private fields"
     Private _BackColor2 As Color 'Χρώμα φόντου του control για Gradient
     Private _GradientUse As Boolean 'Χρήση Gradient ή όχι (true/false)
     Private _GradientDirection As System.Drawing.Drawing2D.LinearGradientMode 'Κατεύθυνση του Gradient
